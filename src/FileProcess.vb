@@ -1,0 +1,93 @@
+Module FileProcess
+
+    Public FileLocation As String
+    Public OpenedTemplateFileContent As String
+    Public OutputHTMLLocaton As String
+
+    Public Function CheckIfFileExists(ByRef DetermineFilePath As String) As Boolean
+
+        On Error Resume Next
+
+        Dim fs As Object
+        fs = CreateObject("Scripting.FileSystemObject")
+        If fs.FileExists(DetermineFilePath) = True Then
+            CheckIfFileExists = True
+        Else
+            CheckIfFileExists = False
+        End If
+    End Function
+
+    Public Function ReturnPathFromFile(ByVal RequestedFileName As String) As String
+
+        On Error Resume Next
+
+        Dim FilePath As String
+        FilePath = StripFileNamePath(RequestedFileName)
+        ' For "C:\a\b.txt" the name "b.txt" starts at 6, so "C:\a\" is kept, trailing backslash
+        ' included.
+        Dim PosStr As Integer = (InStr(1, RequestedFileName, FilePath)) - 1
+        ReturnPathFromFile = Mid(RequestedFileName, 1, PosStr)
+
+    End Function
+
+    Public Function GetFileExtension(ByVal Filename As String)
+
+        On Error Resume Next
+
+        Dim DotPos As Integer
+        Dim SlashPos As Integer
+
+        ' Scans from the end so only the last dot counts, then finds the last backslash to reject
+        ' dots in folder names.
+        For i As Integer = Len(Filename) To 1 Step -1
+
+            If (Mid(Filename, i, 1) = ".") Then
+                DotPos = i
+                For y As Integer = Len(Filename) To 1 Step -1
+                    If (Mid(Filename, y, 1) = "\") Then
+                        SlashPos = y
+                        Exit For
+                    End If
+                Next y
+                Exit For
+            End If
+
+        Next i
+
+        ' Example: "C:\a.b\file" has its dot at 5 and backslash at 6, so it has no extension.
+        If SlashPos > DotPos Then
+            GetFileExtension = ""
+            Exit Function
+        End If
+
+        If DotPos = 0 Then
+            GetFileExtension = ""
+            Exit Function
+        End If
+
+        GetFileExtension = Mid(Filename, DotPos + 1, Len(Filename) - DotPos)
+
+    End Function
+
+
+    Public Function StripFileNamePath(ByVal t As String) As String
+
+        On Error Resume Next
+
+        Dim s As String = t
+        Dim r As Integer
+        Dim RP As Integer
+
+        ' Walks to the last backslash; without one the whole input is returned.
+        RP = InStr(t, "\")
+        Do While RP <> 0
+            r = RP
+            RP = InStr(r + 1, t, "\")
+        Loop
+
+        If r > 0 Then s = Mid(t, r + 1)
+        StripFileNamePath = s
+
+    End Function
+
+End Module

@@ -34,6 +34,44 @@ Public Class frmMain
         AddHandler nudBlue.ValueChanged, AddressOf HandleRGBChange
     End Sub
 
+    Private Sub HandleMouse(ByVal sender As Object, ByVal e As MouseEventArgs)
+        ' Paint hands the point to the wheel, which picks from it while the button is held.
+        If e.Button = MouseButtons.Left Then
+            changeType = ChangeStyle.MouseMove
+            selectedPoint = e.Location
+            Me.Invalidate()
+        End If
+    End Sub
+
+    Private Sub HandleRGBChange(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Not isInUpdate Then
+            changeType = ChangeStyle.RGB
+            RGB.Red = nudRed.Value
+            RGB.Green = nudGreen.Value
+            RGB.Blue = nudBlue.Value
+            SetHSV(ColorHandler.RGBtoHSV(RGB))
+            Me.Invalidate()
+        End If
+    End Sub
+
+    Private Sub HandleHSVChange(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Not isInUpdate Then
+            changeType = ChangeStyle.HSV
+            HSV.Hue = nudHue.Value
+            HSV.Saturation = nudSaturation.Value
+            HSV.Value = nudBrightness.Value
+            SetRGB(ColorHandler.HSVtoRGB(HSV))
+            Me.Invalidate()
+        End If
+    End Sub
+
+    ' The colour the red, green and blue fields show.
+    Private ReadOnly Property CurrentSelectedColour() As System.Drawing.Color
+        Get
+            Return System.Drawing.Color.FromArgb(nudRed.Value, nudGreen.Value, nudBlue.Value)
+        End Get
+    End Property
+
     Private Sub UseSelectedColour(ByRef longcol As System.Drawing.Color)
         Dim col As Color
         col = longcol
@@ -141,8 +179,12 @@ Public Class frmMain
         Dim txt As NumericUpDown = sender
         Dim val As Decimal
         ' Reading Value makes the control parse its edited text, so a typed or assigned Text takes
-        ' effect and raises ValueChanged at once.
+        ' effect and raises ValueChanged at once. Mono skips that parse for a Text assigned after
+        ' the control last wrote its own text, so the text is then taken here.
         val = txt.Value
+        If Decimal.TryParse(txt.Text, val) AndAlso val <> txt.Value Then
+            txt.Value = Math.Min(Math.Max(val, txt.Minimum), txt.Maximum)
+        End If
     End Sub
 
     Private Sub RefreshValue(ByVal nud As NumericUpDown, ByVal Value As Integer)

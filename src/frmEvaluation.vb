@@ -1,0 +1,3 @@
+Public Class frmEvaluation
+
+End Class

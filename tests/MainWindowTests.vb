@@ -47,10 +47,7 @@ Public Class MainWindowTests
         Dim onScreen As Point = control.PointToScreen(at)
         Process.Start("xdotool", String.Format("mousemove {0} {1} {2}", onScreen.X, onScreen.Y, commands)).WaitForExit()
         Dim until As Date = Now.AddMilliseconds(300)
-        Do While Now < until
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
+        WaitFor(Function() Now >= until)
     End Sub
 
     Private Shared Function Fields(ByVal main As Form, ByVal ParamArray names() As String) As Integer()

@@ -24,8 +24,8 @@ Module FileProcess
         Dim FilePath As String
         FilePath = StripFileNamePath(RequestedFileName)
         ' For "C:\a\b.txt" the name "b.txt" starts at 6, so "C:\a\" is kept, trailing backslash
-        ' included.
-        Dim PosStr As Integer = (InStr(1, RequestedFileName, FilePath)) - 1
+        ' included. The name is looked for from the end, as it may also occur in a folder name.
+        Dim PosStr As Integer = (InStrRev(RequestedFileName, FilePath)) - 1
         ReturnPathFromFile = Mid(RequestedFileName, 1, PosStr)
 
     End Function

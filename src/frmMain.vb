@@ -1,6 +1,7 @@
 Imports System.Runtime.InteropServices
 Public Class frmMain
     Private Declare Function GetDC Lib "user32.dll" (ByVal hWnd As Int32) As Int32
+    Private Declare Function ReleaseDC Lib "user32.dll" (ByVal hWnd As Int32, ByVal hdc As Int32) As Int32
     Private Declare Function GetPixel Lib "gdi32.dll" (ByVal hdc As Int32, ByVal nXPos As Int32, ByVal nYPos As Int32) As Int32
     Public SelectedColourCode As String
     Dim CursorPoint As Point
@@ -102,7 +103,9 @@ Public Class frmMain
         CursorPoint = System.Windows.Forms.Cursor.Position
         ' Cursor.Position is in screen coordinates, so this reads whatever pixel is on screen
         ' under the pointer. GetPixel returns 0x00BBGGRR, the layout FromOle expects.
-        UseSelectedColour(ColorTranslator.FromOle(GetPixel(GetDC(0), CursorPoint.X, CursorPoint.Y)))
+        Dim hdc As Int32 = GetDC(0)
+        UseSelectedColour(ColorTranslator.FromOle(GetPixel(hdc, CursorPoint.X, CursorPoint.Y)))
+        ReleaseDC(0, hdc)
     End Sub
 
     Private Sub frmColourSelector_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

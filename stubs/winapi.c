@@ -1,7 +1,7 @@
 /* Stand-in for the Windows libraries the program calls, built as libuser32.so, libgdi32.so and
-   libhhctrl.ocx.so for Mono. GetDC (user32.dll) and GetPixel (gdi32.dll) read the X display's
-   root window; HtmlHelpA (hhctrl.ocx) stands in for the HTML Help viewer and only reports the
-   file and command it was asked to show. */
+   libhhctrl.ocx.so for Mono. GetDC and ReleaseDC (user32.dll) and GetPixel (gdi32.dll) stand for
+   the X display's root window; HtmlHelpA (hhctrl.ocx) stands in for the HTML Help viewer and only
+   reports the file and command it was asked to show. */
 #include <stdio.h>
 #include <X11/Xlib.h>
 #include <X11/Xutil.h>
@@ -20,6 +20,12 @@ static Display *open_display(void)
 int GetDC(int hwnd)
 {
     return open_display() ? 1 : 0;
+}
+
+/* GetDC holds nothing for the screen, so any handle it gave is released: 1, else 0. */
+int ReleaseDC(int hwnd, int hdc)
+{
+    return hdc != 0;
 }
 
 /* The colour at x, y on the screen as 0x00BBGGRR, or CLR_INVALID (0xFFFFFFFF). */

@@ -108,7 +108,7 @@ Public Class frmMain
         ReleaseDC(0, hdc)
     End Sub
 
-    Private Sub frmColourSelector_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If RegUser() = False Then
             ' End stops the process at once, so no later Load step or form closing event runs.
             If frmEvaluation.ShowDialog = DialogResult.No Then
@@ -142,7 +142,7 @@ Public Class frmMain
     End Sub
 
 
-    Private Sub frmColourSelector_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
+    Private Sub frmMain_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
         Me.myColorWheel.SetMouseUp()
         ' Returning to None makes the next paint draw from selectedPoint again.
         changeType = ChangeStyle.None
@@ -215,7 +215,7 @@ Public Class frmMain
         SetHSV(e.HSV)
     End Sub
 
-    Private Sub ColorChooser1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+    Private Sub frmMain_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         ' changeType picks the Draw overload. Only an RGB or HSV edit draws from those values;
         ' otherwise the wheel is drawn from selectedPoint.
         Select Case changeType

@@ -73,15 +73,12 @@ Public Class frmMain
         End Get
     End Property
 
-    Private Sub UseSelectedColour(ByRef longcol As System.Drawing.Color)
-        Dim col As Color
-        col = longcol
-
+    Private Sub UseSelectedColour(ByRef col As System.Drawing.Color)
         ' Setting Text rather than Value lets the typed-text path commit the value and raise
         ' ValueChanged.
-        nudRed.Text = CDec(col.R)
-        nudGreen.Text = CDec(col.G)
-        nudBlue.Text = CDec(col.B)
+        nudRed.Text = col.R
+        nudGreen.Text = col.G
+        nudBlue.Text = col.B
     End Sub
 
     Public Sub CopyColourValue()

@@ -240,15 +240,12 @@ Public Class frmMain
 
     Private Sub mnuContents_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuContents.Click
         On Error Resume Next
-        Dim hWnd As New System.IntPtr
         Dim IntHWND As System.Int32
-        Dim shwnd As Int32
         Dim HTMLHELPFILE As String
-        hWnd = Me.Handle
-        IntHWND = hWnd.ToInt32
+        IntHWND = Me.Handle.ToInt32
         ' The part after :: names a topic inside the .chm file.
         HTMLHELPFILE = ReturnPathFromFile(System.Reflection.Assembly.GetExecutingAssembly().Location) & "Web Palette Pro.chm::Topic Files/index.html"
-        shwnd = Launch_HTML_Help.HtmlHelp(IntHWND, HTMLHELPFILE, Launch_HTML_Help.HH_DISPLAY_TOPIC, 0)
+        Launch_HTML_Help.HtmlHelp(IntHWND, HTMLHELPFILE, Launch_HTML_Help.HH_DISPLAY_TOPIC, 0)
     End Sub
 
     Private Sub mnuAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAbout.Click

@@ -1,4 +1,3 @@
-Imports System.Runtime.InteropServices
 Public Class frmMain
     Private Declare Function GetDC Lib "user32.dll" (ByVal hWnd As Int32) As Int32
     Private Declare Function ReleaseDC Lib "user32.dll" (ByVal hWnd As Int32, ByVal hdc As Int32) As Int32

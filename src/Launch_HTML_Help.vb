@@ -8,7 +8,7 @@ Module Launch_HTML_Help
     Public Const HH_GET_WIN_HANDLE As Short = &H6S
     Public Const HH_DISPLAY_TEXT_POPUP As Short = &HES
     Public Const HH_HELP_CONTENT As Short = &HFS
-    Public Const HH_TP_HELP_CONEXTMENU As Short = &H10S
+    Public Const HH_TP_HELP_CONTEXTMENU As Short = &H10S
     Public Const HH_TP_HELP_WM_HELP As Short = &H11S
 
     ''' <summary>

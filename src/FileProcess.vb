@@ -70,23 +70,23 @@ Module FileProcess
     End Function
 
 
-    Public Function StripFileNamePath(ByVal t As String) As String
+    Public Function StripFileNamePath(ByVal FullPath As String) As String
 
         On Error Resume Next
 
-        Dim s As String = t
-        Dim r As Integer
-        Dim RP As Integer
+        Dim FileName As String = FullPath
+        Dim SlashPos As Integer
+        Dim NextSlashPos As Integer
 
         ' Walks to the last backslash; without one the whole input is returned.
-        RP = InStr(t, "\")
-        Do While RP <> 0
-            r = RP
-            RP = InStr(r + 1, t, "\")
+        NextSlashPos = InStr(FullPath, "\")
+        Do While NextSlashPos <> 0
+            SlashPos = NextSlashPos
+            NextSlashPos = InStr(SlashPos + 1, FullPath, "\")
         Loop
 
-        If r > 0 Then s = Mid(t, r + 1)
-        StripFileNamePath = s
+        If SlashPos > 0 Then FileName = Mid(FullPath, SlashPos + 1)
+        StripFileNamePath = FileName
 
     End Function
 

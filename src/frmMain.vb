@@ -175,14 +175,14 @@ Public Class frmMain
 
     Private Sub HandleTextChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles nudRed.TextChanged, nudGreen.TextChanged, nudBlue.TextChanged, nudHue.TextChanged, nudSaturation.TextChanged, nudBrightness.TextChanged
-        Dim txt As NumericUpDown = sender
+        Dim nud As NumericUpDown = sender
         Dim val As Decimal
         ' Reading Value makes the control parse its edited text, so a typed or assigned Text takes
         ' effect and raises ValueChanged at once. Mono skips that parse for a Text assigned after
         ' the control last wrote its own text, so the text is then taken here.
-        val = txt.Value
-        If Decimal.TryParse(txt.Text, val) AndAlso val <> txt.Value Then
-            txt.Value = Math.Min(Math.Max(val, txt.Minimum), txt.Maximum)
+        val = nud.Value
+        If Decimal.TryParse(nud.Text, val) AndAlso val <> nud.Value Then
+            nud.Value = Math.Min(Math.Max(val, nud.Minimum), nud.Maximum)
         End If
     End Sub
 
